@@ -2,8 +2,8 @@ Imports System.Timers
 Imports System.Diagnostics
 Public Class frmInstall
     ''' <summary>
-    ''' Holds the step arguments for a custom run and stays empty until a step is picked. Neither
-    ''' clear() nor the Standard option resets it.
+    ''' Holds the step arguments for a custom run and stays empty until a step is picked. The
+    ''' Standard option empties it again, and clear() selects Standard.
     ''' </summary>
     Dim argString As String = ""
     Dim outString As String = ""
@@ -85,6 +85,8 @@ Public Class frmInstall
         Try
             cboInstall.Visible = False
             cboInstall.Text = ""
+            cboInstall.SelectedIndex = -1
+            argString = ""
             grpInstallStep.Visible = False
         Catch ex As Exception
             MessageBox.Show(ex.ToString)

@@ -267,6 +267,12 @@ Public Class JobTests
             Assert.Equal("install.pl -step " & steps(i), LoggedRun(i + 2))
         Next
 
+        ' Back to Standard and to Custom, with no step chosen, runs no step.
+        form.radStandard.PerformClick()
+        form.radCustom.PerformClick()
+        form.btnRunInstall.PerformClick()
+        Assert.Equal("install.pl", LoggedRun(9))
+
         form.btnClear.PerformClick()
         Assert.True(form.radStandard.Checked)
         Assert.False(form.grpInstallStep.Visible)
