@@ -134,7 +134,13 @@ Partial Public Class frmMain
 
     Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
         Try
-            ClearDocument()
+            If isChanged = True Then
+                If MessageBox.Show("The current document is not saved. Are you sure?", "Confirm", MessageBoxButtons.YesNo) = DialogResult.Yes Then
+                    ClearDocument()
+                End If
+            Else
+                ClearDocument()
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
         End Try

@@ -152,18 +152,19 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub UnsavedChanges_NewAndOpenAskFirst_NoKeepsTheText()
+    Public Sub UnsavedChanges_NewOpenAndCloseAskFirst_NoKeepsTheText()
         ShowMain()
         mainWindow.rtbMain.Text = "keep me"
         Dim seen As New List(Of String)
         For Each click As Action In {Sub() mainWindow.mnuFileNew.PerformClick(),
                                      Sub() mainWindow.mnuFileOpen.PerformClick(),
-                                     Sub() Tool(mainWindow.Open)}
+                                     Sub() Tool(mainWindow.Open),
+                                     Sub() mainWindow.mnuFileClose.PerformClick()}
             WhenMessage("No", seen)
             click()
         Next
 
-        Assert.Equal(3, seen.Count)
+        Assert.Equal(4, seen.Count)
         Assert.All(seen, Sub(text) Assert.StartsWith("The current document is not save", text))
         Assert.Equal("keep me", mainWindow.rtbMain.Text)
     End Sub
@@ -220,6 +221,7 @@ Public Class JobTests
         ShowMain()
         OpenNew("dbhost localhost")
         mainWindow.rtbMain.AppendText(" changed")
+        WhenMessage("Yes")
         mainWindow.mnuFileClose.PerformClick()
 
         Assert.Equal("", mainWindow.rtbMain.Text)
