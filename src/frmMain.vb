@@ -193,16 +193,15 @@ Partial Public Class frmMain
     Public Sub OpenDocument()
         Try
             If ofdOpenFile.ShowDialog = DialogResult.OK Then
-                ' documentName is assigned before the file is read, so it stays set even if the
-                ' read fails.
-                documentName = ofdOpenFile.FileName
                 Dim newFile As System.IO.StreamReader
                 ' OpenText reads the file as UTF-8 unless a byte order mark says otherwise.
-                newFile = System.IO.File.OpenText(documentName)
+                newFile = System.IO.File.OpenText(ofdOpenFile.FileName)
                 rtbMain.Text = newFile.ReadToEnd
                 newFile.Close()
                 ' Must follow the Text assignment above for the same reason.
                 isChanged = False
+                ' Named only once the file is read, so a failed read leaves the document unnamed.
+                documentName = ofdOpenFile.FileName
                 sbrMain.Panels(0).Text = ofdOpenFile.FileName
             End If
         Catch ex As Exception

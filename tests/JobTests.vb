@@ -185,6 +185,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub OpenFile_ThatCannotBeRead_LeavesTheDocumentUnnamed()
+        ShowMain()
+        Dim cfg = Path.Combine(work, "locked.cfg")
+        File.WriteAllText(cfg, "keep")
+        Using lock = File.Open(cfg, FileMode.Open, FileAccess.Read, FileShare.None)
+            WhenMessage("OK")
+            WhenFileDialog(OpenTitle, cfg)
+            mainWindow.mnuFileOpen.PerformClick()
+        End Using
+
+        ' Unnamed, so Save asks for a name instead of writing the empty editor over the file.
+        WhenFileDialog(SaveTitle, Nothing)
+        mainWindow.mnuFileSave.PerformClick()
+        Assert.Equal("keep", File.ReadAllText(cfg))
+    End Sub
+
+    <Fact>
     Public Sub Save_WithNoName_AsksForOne_CancelWritesNothing()
         ShowMain()
         Dim cfg = Path.Combine(work, "saved.cfg")
