@@ -228,13 +228,13 @@ Partial Public Class frmMain
         '
         Me.ofdOpenFile.Filter = "Configuration files (*.cfg)|*.cfg|Text files (*.txt)|*.txt|Rich Text Files(*.rtf)" & _
         "|*.rtf|All Files (*.*)|*.*"
-        Me.ofdOpenFile.InitialDirectory = "Application.ExecutablePath"
+        Me.ofdOpenFile.InitialDirectory = Application.StartupPath
         Me.ofdOpenFile.Title = "Select a file to open"
         '
         'sfdSaveFile
         '
         Me.sfdSaveFile.Filter = "Configuration files (*.cfg)|*.cfg|Text files (*.txt)|*.txt"
-        Me.sfdSaveFile.InitialDirectory = "Application.ExecutablePath"
+        Me.sfdSaveFile.InitialDirectory = Application.StartupPath
         Me.sfdSaveFile.Title = "Select a file to save"
         '
         'sbrMain

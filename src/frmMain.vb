@@ -20,8 +20,8 @@ Partial Public Class frmMain
     Private documentName As String = ""
     Private isChanged As Boolean = False
     ''' <summary>
-    ''' Set on every text change and read only on Enter to size pnlDirty, while isChanged drives the
-    ''' unsaved-changes prompts.
+    ''' Set on every text change, reset with isChanged, and read only on Enter to size pnlDirty, while
+    ''' isChanged drives the unsaved-changes prompts.
     ''' </summary>
     Private fblnDirty As Boolean = False
 
@@ -167,7 +167,7 @@ Partial Public Class frmMain
             ' reset isChanged only after the assignment, and that order must be kept.
             isChanged = True
             fblnDirty = True
-            pnlDirty.Width = 0
+            pnlDirty.Width = 50
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -184,6 +184,8 @@ Partial Public Class frmMain
             sbrMain.Panels(0).Text = documentName
             ' Must follow rtbMain.Clear, whose TextChanged sets isChanged to True.
             isChanged = False
+            fblnDirty = False
+            pnlDirty.Width = 0
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -200,6 +202,8 @@ Partial Public Class frmMain
                 newFile.Close()
                 ' Must follow the Text assignment above for the same reason.
                 isChanged = False
+                fblnDirty = False
+                pnlDirty.Width = 0
                 ' Named only once the file is read, so a failed read leaves the document unnamed.
                 documentName = ofdOpenFile.FileName
                 sbrMain.Panels(0).Text = ofdOpenFile.FileName
@@ -221,6 +225,7 @@ Partial Public Class frmMain
             pnlFileName.Text = documentName
             pnlDirty.Width = 0
             isChanged = False
+            fblnDirty = False
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -280,9 +285,7 @@ Partial Public Class frmMain
             Else
                 pnlDirty.Width = 0
             End If
-            ' This shows the last file chosen in the open dialog, which can differ from
-            ' documentName after Save As.
-            pnlFileName.Text = ofdOpenFile.FileName
+            pnlFileName.Text = documentName
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
         End Try
