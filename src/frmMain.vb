@@ -8,13 +8,9 @@ Partial Public Class frmMain
 
         'Add any initialization after the InitializeComponent() call
 
-        With sbrMain
-            ' Panels(0) is pnlFileName and Panels(2) is pnlDate, following the AddRange order in
-            ' the designer.
-            .Panels(0).Text = ""
-            ' The date is set once at construction and is not refreshed while the form stays open.
-            .Panels(2).Text = Date.Today.ToShortDateString
-        End With
+        pnlFileName.Text = ""
+        ' The date is set once at construction and is not refreshed while the form stays open.
+        pnlDate.Text = Date.Today.ToShortDateString
     End Sub
 
     Private documentName As String = ""
@@ -181,7 +177,7 @@ Partial Public Class frmMain
         Try
             rtbMain.Clear()
             documentName = ""
-            sbrMain.Panels(0).Text = documentName
+            pnlFileName.Text = documentName
             ' Must follow rtbMain.Clear, whose TextChanged sets isChanged to True.
             isChanged = False
             fblnDirty = False
@@ -206,7 +202,7 @@ Partial Public Class frmMain
                 pnlDirty.Width = 0
                 ' Named only once the file is read, so a failed read leaves the document unnamed.
                 documentName = ofdOpenFile.FileName
-                sbrMain.Panels(0).Text = ofdOpenFile.FileName
+                pnlFileName.Text = ofdOpenFile.FileName
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -221,7 +217,6 @@ Partial Public Class frmMain
             newFile = System.IO.File.CreateText(documentName)
             newFile.Write(rtbMain.Text)
             newFile.Close()
-            ' pnlFileName is the same panel as sbrMain.Panels(0).
             pnlFileName.Text = documentName
             pnlDirty.Width = 0
             isChanged = False
