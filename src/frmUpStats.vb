@@ -82,10 +82,7 @@ Public Class frmUpStats
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Handles the Update button despite its name.
-    ''' </summary>
-    Private Sub btnRunStats_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRunUpdate.Click
+    Private Sub btnRunUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRunUpdate.Click
         Try
             If radUpStandard.Checked = True Then
                 ' Shell execute opens update.pl through its file association, resolved from the
@@ -101,22 +98,14 @@ Public Class frmUpStats
                 End Try
             End If
         Catch ex As Exception
-            Dim msg As String
-            msg = "You receved this error because either ActivePerl is not properly installed on your computer, or you are not running Windows 2000 or later."
-            Dim t As String
-            t = "Oops!"
-            MessageBox.Show(msg, t, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("You receved this error because either ActivePerl is not properly installed on your computer, or you are not running Windows 2000 or later.", "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub cboUpdate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboUpdate.SelectedIndexChanged
         Try
         Catch ex As Exception
-            Dim msg As String
-            msg = "You receved this error because either ActivePerl is not properly installed on your computer, or you are not running Windows 2000 or later."
-            Dim t As String
-            t = "Oops!"
-            MessageBox.Show(msg, t, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("You receved this error because either ActivePerl is not properly installed on your computer, or you are not running Windows 2000 or later.", "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
