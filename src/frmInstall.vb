@@ -1,4 +1,3 @@
-Imports System.Timers
 Imports System.Diagnostics
 Public Class frmInstall
     ''' <summary>
@@ -56,7 +55,7 @@ Public Class frmInstall
         Try
             ' A standard run passes no arguments, so install.pl runs every step.
             If radStandard.Checked = True Then
-                Process.Start("install.pl").ToString()
+                Process.Start("install.pl")
                 Exit Sub
             End If
             ' Errors in a custom run are caught here and shown in full, so the ActivePerl message
