@@ -19,7 +19,7 @@ Partial Class frmUpStats
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Friend WithEvents radupCustom As System.Windows.Forms.RadioButton
+    Friend WithEvents radUpCustom As System.Windows.Forms.RadioButton
     Friend WithEvents btnClear As System.Windows.Forms.Button
     Friend WithEvents btnRunClose As System.Windows.Forms.Button
     Friend WithEvents btnRunUpdate As System.Windows.Forms.Button
@@ -28,7 +28,7 @@ Partial Class frmUpStats
     Friend WithEvents radUpStandard As System.Windows.Forms.RadioButton
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmUpStats))
-        Me.radupCustom = New System.Windows.Forms.RadioButton
+        Me.radUpCustom = New System.Windows.Forms.RadioButton
         Me.btnClear = New System.Windows.Forms.Button
         Me.btnRunClose = New System.Windows.Forms.Button
         Me.btnRunUpdate = New System.Windows.Forms.Button
@@ -38,14 +38,14 @@ Partial Class frmUpStats
         Me.grpUpStep.SuspendLayout()
         Me.SuspendLayout()
         '
-        'radupCustom
+        'radUpCustom
         '
-        Me.radupCustom.Enabled = False
-        Me.radupCustom.Location = New System.Drawing.Point(16, 40)
-        Me.radupCustom.Name = "radupCustom"
-        Me.radupCustom.Size = New System.Drawing.Size(256, 24)
-        Me.radupCustom.TabIndex = 19
-        Me.radupCustom.Text = "Run Psychostats Update with Options"
+        Me.radUpCustom.Enabled = False
+        Me.radUpCustom.Location = New System.Drawing.Point(16, 40)
+        Me.radUpCustom.Name = "radUpCustom"
+        Me.radUpCustom.Size = New System.Drawing.Size(256, 24)
+        Me.radUpCustom.TabIndex = 19
+        Me.radUpCustom.Text = "Run Psychostats Update with Options"
         '
         'btnClear
         '
@@ -104,7 +104,7 @@ Partial Class frmUpStats
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.CancelButton = Me.btnRunClose
         Me.ClientSize = New System.Drawing.Size(292, 299)
-        Me.Controls.Add(Me.radupCustom)
+        Me.Controls.Add(Me.radUpCustom)
         Me.Controls.Add(Me.btnClear)
         Me.Controls.Add(Me.btnRunClose)
         Me.Controls.Add(Me.btnRunUpdate)

@@ -30,7 +30,7 @@ Public Class frmUpStats
     Public Sub clear()
         Try
             radUpStandard.Checked = True
-            radupCustom.Checked = False
+            radUpCustom.Checked = False
             cboUpdate.Visible = False
             cboUpdate.Text = ""
             grpUpStep.Visible = False
@@ -73,7 +73,7 @@ Public Class frmUpStats
         End Try
     End Sub
 
-    Private Sub radupCustom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radupCustom.CheckedChanged
+    Private Sub radUpCustom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radUpCustom.CheckedChanged
         Try
             grpUpStep.Visible = True
             cboUpdate.Visible = True
