@@ -298,8 +298,8 @@ Partial Public Class frmMain
 
     Private Sub mnuUpdateStats_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdateStats.Click
         Try
-            Dim FSU As New frmUpStats()
-            FSU.Show()
+            Dim FUS As New frmUpStats()
+            FUS.Show()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
         End Try
